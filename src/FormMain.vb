@@ -573,7 +573,7 @@ ButtonCom_Click_Error:
         End If
     End Sub
 
-    Private Sub TextBoxSend_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBoxSend_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxSend.KeyPress
 
         ' Return key moves to next control
         If e.KeyChar = ControlChars.Cr Then
