@@ -329,7 +329,9 @@ ButtonCom_Click_Error:
         ' example through the DoEvents in ButtonSend_Click.
         Timer1.Enabled = False
 
-        RecString = SerialPort1.ReadExisting
+        ' Under Mono, ReadExisting on a silent port waits ReadTimeout and then throws, so it is
+        ' called only when bytes are waiting.
+        If SerialPort1.BytesToRead > 0 Then RecString = SerialPort1.ReadExisting Else RecString = ""
         Dim L As Integer = RecString.Length     ' Character count
 
         If L > 0 Then
