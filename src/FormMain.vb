@@ -273,9 +273,6 @@ ButtonCom_Click_Error:
 
     Private Sub ComboBoxBaud_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxBaud.SelectedIndexChanged
         SerialPort1.BaudRate = ComboBoxBaud.SelectedItem
-        SerialPort1.DataBits = 7
-        SerialPort1.Parity = Parity.None
-        SerialPort1.StopBits = StopBits.Two
     End Sub
 
     Private Sub ComboBoxParity_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxParity.SelectedIndexChanged
