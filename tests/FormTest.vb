@@ -21,6 +21,7 @@ Public MustInherit Class FormTest
         Start()
         Main.ListBox1.SelectedItem = Main.ListBox1.Items.Cast(Of String).First(Function(Item) Item.StartsWith(Port & " "))
         Main.ButtonCom.PerformClick()
+        Main.SerialPort1.DiscardInBuffer()
     End Sub
 
     ' A port entry in the working folder, leading to Target; it goes with the test.
@@ -29,9 +30,9 @@ Public MustInherit Class FormTest
         Links.Add(Port)
     End Sub
 
-    ' Lets the window's timers run until Done holds, for at most Seconds.
-    Protected Shared Function WaitFor(ByVal Done As Func(Of Boolean), Optional ByVal Seconds As Integer = 5) As Boolean
-        Dim Limit As Date = Now.AddSeconds(Seconds)
+    ' Lets the window's timers run until Done holds, for at most Milliseconds.
+    Protected Shared Function WaitFor(ByVal Done As Func(Of Boolean), Optional ByVal Milliseconds As Integer = 5000) As Boolean
+        Dim Limit As Date = Now.AddMilliseconds(Milliseconds)
         Do Until Done() OrElse Now > Limit
             Application.DoEvents()
             Threading.Thread.Sleep(10)
