@@ -21,7 +21,7 @@ Public MustInherit Class FormTest
         Start()
         Main.ListBox1.SelectedItem = Main.ListBox1.Items.Cast(Of String).First(Function(Item) Item.StartsWith(Port & " "))
         Main.ButtonCom.PerformClick()
-        Main.SerialPort1.DiscardInBuffer()
+        Main.SerialPort1.DiscardInBuffer()      ' echoes an earlier test left unread
     End Sub
 
     ' A port entry in the working folder, leading to Target; it goes with the test.
