@@ -232,7 +232,7 @@ ListBox1_SelectedIndexChanged_Error:
         If SerialPort1.IsOpen = False Then
 
             SerialPort1.Open()  ' Open the com port
-            SerialPort1.DtrEnable = True
+            SerialPort1.DtrEnable = CheckBoxDTR.Checked
             ButtonCom.Text = "Close"
 
             ListBox1.Enabled = False
@@ -687,6 +687,8 @@ ButtonCom_Click_Error:
                     ls.Add(Mid(s, i + 1, N - i - 1) & "     " & Mid(s, 1, i - 2))
                 End If
             Next
+            collection.Dispose()
+            searcher.Dispose()
 
             ' Sort the list by name
             ls.Sort()

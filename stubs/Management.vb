@@ -9,6 +9,7 @@ Imports System.Text.RegularExpressions
 Namespace System.Management
 
     Public Class ManagementObjectSearcher
+        Inherits Global.System.ComponentModel.Component
 
         Public Sub New(ByVal scope As String, ByVal queryString As String)
         End Sub
@@ -43,6 +44,11 @@ Namespace System.Management
 
     Public Class ManagementObjectCollection
         Inherits Global.System.Collections.Generic.List(Of ManagementObject)
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Clear()
+        End Sub
     End Class
 
     Public Class ManagementObject
