@@ -38,12 +38,12 @@ Public Class SerialTests
         Main.ComboBoxParity.SelectedIndex = 2
         Main.ComboBoxFlow.SelectedIndex = 1
         Main.ComboBoxStopBits.SelectedIndex = 1
-        Main.ComboBoxDataBits.SelectedIndex = 0
+        Main.ComboBoxDataBits.SelectedIndex = 1
         Main.ComboBoxBaud.SelectedIndex = 18
         Assert.Equal(57600, Main.SerialPort1.BaudRate)
         Assert.Equal(Parity.Even, Main.SerialPort1.Parity)
         Assert.Equal(Handshake.XOnXOff, Main.SerialPort1.Handshake)
-        Assert.Equal(7, Main.SerialPort1.DataBits)
+        Assert.Equal(8, Main.SerialPort1.DataBits)
         Assert.Equal(StopBits.OnePointFive, Main.SerialPort1.StopBits)
     End Sub
 
