@@ -704,7 +704,7 @@ ButtonCom_Click_Error:
         i = 1
         Ports = IO.Ports.SerialPort.GetPortNames()   ' Refresh available physical Com ports
         Dim PortParts() As String       ' System parts for one physical port
-        Dim NoError As Boolean = False  ' Physical Com port matches listbox
+        Dim Listed As Boolean = False  ' Physical Com port matches listbox
         ' Any port reported by GetPortNames that has no matching entry in the WMI list is added by
         ' its bare name.
         For Each Port In Ports          ' Available physical Com ports
@@ -717,16 +717,16 @@ ButtonCom_Click_Error:
                 If Not Char.IsDigit(Microsoft.VisualBasic.Right(Port, 1)) Then  ' USB Com ports have the same number of digits (4)
                     Port = Mid(Port, 1, Port.Length - 1)                        ' Single digit Com ports have no trailing space
                 End If
-                If PortParts(0) = Port Then NoError = True  ' Match found
+                If PortParts(0) = Port Then Listed = True  ' Match found
             Next
 
             ' Check if Available physical Com port in listbox or An extra port not physically available
-            If Not NoError Then
+            If Not Listed Then
                 ' Phantom USB
                 ListBox1.Items.Add(Port)    ' Add phantom USB Com port not found above to the listbox
             Else
-                ' NoError is reset after each matched port so the next port starts unmatched.
-                NoError = False
+                ' Listed is reset after each matched port so the next port starts unmatched.
+                Listed = False
             End If
         Next
 
