@@ -36,7 +36,7 @@ Partial Class FormMain
         Me.RadioButtonCRLF = New System.Windows.Forms.RadioButton()
         Me.RadioButtonLF = New System.Windows.Forms.RadioButton()
         Me.RadioButtonCR = New System.Windows.Forms.RadioButton()
-        Me.ButtonEsc = New System.Windows.Forms.Button()
+        Me.ButtonSendControl = New System.Windows.Forms.Button()
         Me.ButtonSendRepeat = New System.Windows.Forms.Button()
         Me.ComboBoxDelay = New System.Windows.Forms.ComboBox()
         Me.CheckBoxShowH = New System.Windows.Forms.CheckBox()
@@ -215,16 +215,16 @@ Partial Class FormMain
         Me.ToolTip1.SetToolTip(Me.RadioButtonCR, "Add CR to send")
         Me.RadioButtonCR.UseVisualStyleBackColor = True
         '
-        'ButtonEsc
+        'ButtonSendControl
         '
-        Me.ButtonEsc.Enabled = False
-        Me.ButtonEsc.Location = New System.Drawing.Point(7, 20)
-        Me.ButtonEsc.Name = "ButtonEsc"
-        Me.ButtonEsc.Size = New System.Drawing.Size(70, 22)
-        Me.ButtonEsc.TabIndex = 29
-        Me.ButtonEsc.Text = "Send"
-        Me.ToolTip1.SetToolTip(Me.ButtonEsc, "Send Control character")
-        Me.ButtonEsc.UseVisualStyleBackColor = True
+        Me.ButtonSendControl.Enabled = False
+        Me.ButtonSendControl.Location = New System.Drawing.Point(7, 20)
+        Me.ButtonSendControl.Name = "ButtonSendControl"
+        Me.ButtonSendControl.Size = New System.Drawing.Size(70, 22)
+        Me.ButtonSendControl.TabIndex = 29
+        Me.ButtonSendControl.Text = "Send"
+        Me.ToolTip1.SetToolTip(Me.ButtonSendControl, "Send Control character")
+        Me.ButtonSendControl.UseVisualStyleBackColor = True
         '
         'ButtonSendRepeat
         '
@@ -510,7 +510,7 @@ Partial Class FormMain
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.ComboBoxControl)
-        Me.GroupBox3.Controls.Add(Me.ButtonEsc)
+        Me.GroupBox3.Controls.Add(Me.ButtonSendControl)
         Me.GroupBox3.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox3.ForeColor = System.Drawing.Color.Maroon
         Me.GroupBox3.Location = New System.Drawing.Point(492, 181)
@@ -821,7 +821,7 @@ Partial Class FormMain
     Friend WithEvents ButtonSend As System.Windows.Forms.Button
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents ComboBoxControl As System.Windows.Forms.ComboBox
-    Friend WithEvents ButtonEsc As System.Windows.Forms.Button
+    Friend WithEvents ButtonSendControl As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents ButtonQueueTestMsg As System.Windows.Forms.Button
     Friend WithEvents ButtonSendRepeat As System.Windows.Forms.Button

@@ -237,7 +237,7 @@ ListBox1_SelectedIndexChanged_Error:
 
             ListBox1.Enabled = False
             ButtonSend.Enabled = True
-            ButtonEsc.Enabled = True
+            ButtonSendControl.Enabled = True
             ButtonSendRepeat.Enabled = True
             Timer1.Enabled = True
             Timer3.Enabled = True
@@ -249,7 +249,7 @@ ListBox1_SelectedIndexChanged_Error:
             ButtonCom.Text = "Open"
             ListBox1.Enabled = True
             ButtonSend.Enabled = False
-            ButtonEsc.Enabled = False
+            ButtonSendControl.Enabled = False
             ButtonSendRepeat.Enabled = False
             Timer1.Enabled = False
             Timer3.Enabled = False
@@ -549,7 +549,7 @@ ButtonCom_Click_Error:
         LabelTx.Visible = False
     End Sub
 
-    Private Sub ButtonEsc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEsc.Click
+    Private Sub ButtonSendControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSendControl.Click
         Dim N As Integer = ComboBoxControl.SelectedIndex
         ' Combo index 32 is the DEL entry, which is sent as code 127.
         If N = 32 Then N = 127

@@ -23,12 +23,12 @@ Public Class SerialTests
         OpenPort("COM1")
         Assert.True(Main.SerialPort1.IsOpen)
         Assert.Equal("Close", Main.ButtonCom.Text)
-        Assert.True(Main.ButtonSend.Enabled And Main.ButtonEsc.Enabled And Main.ButtonSendRepeat.Enabled)
+        Assert.True(Main.ButtonSend.Enabled And Main.ButtonSendControl.Enabled And Main.ButtonSendRepeat.Enabled)
         Assert.False(Main.ListBox1.Enabled)
         Main.ButtonCom.PerformClick()
         Assert.False(Main.SerialPort1.IsOpen)
         Assert.Equal("Open", Main.ButtonCom.Text)
-        Assert.False(Main.ButtonSend.Enabled Or Main.ButtonEsc.Enabled Or Main.ButtonSendRepeat.Enabled)
+        Assert.False(Main.ButtonSend.Enabled Or Main.ButtonSendControl.Enabled Or Main.ButtonSendRepeat.Enabled)
         Assert.True(Main.ListBox1.Enabled)
     End Sub
 
@@ -94,9 +94,9 @@ Public Class SerialTests
     Public Sub ControlCharactersComeBack()
         OpenPort("COM1")
         Main.CheckBoxShowN.Checked = True
-        Main.ButtonEsc.PerformClick()
+        Main.ButtonSendControl.PerformClick()
         Main.ComboBoxControl.SelectedIndex = 32
-        Main.ButtonEsc.PerformClick()
+        Main.ButtonSendControl.PerformClick()
         Assert.True(WaitFor(Function() Main.TextBoxRec.Text = "[27][127]"), Main.TextBoxRec.Text)
     End Sub
 
