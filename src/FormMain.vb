@@ -213,8 +213,8 @@ Public Class FormMain
         ' The Parity combo order None, Odd, Even, Mark, Space matches the Parity enum values 0 to
         ' 4, and the Flow combo order None, Xon/Xoff, Hardware matches Handshake 0 to 2. The same
         ' holds in the two SelectedIndexChanged handlers below, so keep the item order.
-        ComboBoxParity.SelectedIndex = CInt(SerialPort1.Parity)
-        ComboBoxFlow.SelectedIndex = CInt(SerialPort1.Handshake)
+        ComboBoxParity.SelectedIndex = SerialPort1.Parity
+        ComboBoxFlow.SelectedIndex = SerialPort1.Handshake
 
         Exit Sub ' Skip error handler
 
@@ -784,9 +784,7 @@ ButtonCom_Click_Error:
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         ' CInt of a Boolean gives -1 for True, so an asserted line shows as "Dsr=-1" and a clear
         ' one as "Dsr=0".
-        Dim DSR As Integer = CInt(SerialPort1.DsrHolding)
-        Dim CTS As Integer = CInt(SerialPort1.CtsHolding)
-        LabelSig.Text = "Dsr=" & CStr(DSR) & "  Cts=" & CStr(CTS)
+        LabelSig.Text = "Dsr=" & CInt(SerialPort1.DsrHolding) & "  Cts=" & CInt(SerialPort1.CtsHolding)
         LabelPin.Text = "Pin=" & SigName
     End Sub
 
@@ -798,7 +796,7 @@ ButtonCom_Click_Error:
     Private Sub SerialPort1_PinChanged(ByVal sender As Object, ByVal e As System.IO.Ports.SerialPinChangedEventArgs) Handles SerialPort1.PinChanged
         ' PinChanged is raised on a worker thread, so this handler only records the pin name;
         ' Timer3 shows it on the UI thread every 500 ms.
-        SigPin = CInt(e.EventType)
+        SigPin = e.EventType
         Select Case SigPin   ' Display which pin has changed state
             Case SerialPinChange.Ring
                 SigName = "Ring"
